@@ -1,5 +1,4 @@
 Imports System.Linq
-Imports DevExpress.XtraReports.UI
 Imports Xunit
 
 Public Class TIPrint4PelveliaTests
@@ -52,7 +51,7 @@ Public Class TIPrint4PelveliaTests
                 Assert.Equal(":", rows(i)(1).Text)
                 Assert.Equal(New System.Drawing.Point(117, y), rows(i)(2).Location)
             Next
-            Assert.Equal(report.ReportHeader.Height, 67 + 4 * 25)
+            Assert.Equal(67 + 4 * 25, report.ReportHeader.Height)
         End Using
     End Sub
 
